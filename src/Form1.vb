@@ -43,6 +43,9 @@ Public Class Form1
     Public Chekit As Double
     Public R, S, K As Double
     Public A_sr, K_sr As Double
+    Public ИндКарт As Integer
+    Public МассивКарт(0 To 5) As Image
+    Public h_p, b_1, b_2, b_3, Kr_sh As Double
     Public Const razm As Integer = 30
     Public Const ZS As Double = 1.618
     Public Sub LoadList4(ByVal task As Integer)
@@ -741,7 +744,7 @@ Public Class Form1
     Private Sub Картинка_Click(sender As Object, e As EventArgs) Handles Картинка.Click
 
         ' Форма - схема
-        Form2.PictureBox1.BackgroundImage = Nothing
+        Form2.PictureBox1.BackgroundImage = МассивКарт(ИндКарт)
         Form2.Show()
 
     End Sub
