@@ -591,6 +591,7 @@ Public Class Form1
         MenuStrip.Items.Add("Пункт 3")
 
         '--------- 1-----
+        ComboBox1.Items.Clear()
         Call LoadList1(1)
         '--------- 2-----
         Call LoadList2(1)
@@ -622,22 +623,22 @@ Public Class Form1
         Chekit = 0
     End Sub
     '*******************************
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         ListBox1.Items.Clear()
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
         ListBox1.Items.Clear()
     End Sub
 
-    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
         ListBox1.Items.Clear()
     End Sub
-    Private Sub TextBox4_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox4_TextChanged(sender As Object, e As EventArgs) Handles TextBox4.TextChanged
         ListBox1.Items.Clear()
     End Sub
 
-    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged
         ListBox1.Items.Clear()
     End Sub
 
@@ -648,12 +649,12 @@ Public Class Form1
         ListBox1.Items.Clear()
     End Sub
 
-    Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles TextBox5.TextChanged
         ListBox1.Items.Clear()
     End Sub
 
 
-    Private Sub TextBox9_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox9_TextChanged(sender As Object, e As EventArgs) Handles TextBox9.TextChanged
         ListBox1.Items.Clear()
     End Sub
 
@@ -676,7 +677,7 @@ Public Class Form1
         ListBox1.Items.Clear()
     End Sub
 
-    Private Sub TextBox10_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox10_TextChanged(sender As Object, e As EventArgs) Handles TextBox10.TextChanged
         ListBox1.Items.Clear()
     End Sub
     Private Sub TabPage1_Click(sender As Object, e As EventArgs)
@@ -697,14 +698,17 @@ Public Class Form1
         TextBox3.Text = DGr(i)
         If TipGr(i) = 1 Then
             RadioButton1.Select()
+            RadioButton1.Checked = True
             TipG = 1
         End If
         If TipGr(i) = 2 Then
             RadioButton2.Select()
+            RadioButton2.Checked = True
             TipG = 2
         End If
         If TipGr(i) = 3 Then
             RadioButton3.Select()
+            RadioButton3.Checked = True
             TipG = 3
 
         End If
