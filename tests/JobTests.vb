@@ -52,4 +52,68 @@ Public Class JobTests
         f.TextBox9.Text = "6"
         Assert.Empty(f.ListBox1.Items)
     End Sub
+
+    <Fact>
+    Sub NoiseListsPutTheChosenLevel()
+        Dim f = Start()
+        f.RadioButton5.Checked = True
+        Assert.Equal(25, f.ComboBox1.Items.Count)
+        f.ComboBox1.SelectedIndex = 0
+        Assert.Equal("60", f.TextBox4.Text)
+        f.RadioButton4.Checked = True
+        Assert.Equal(11, f.ComboBox1.Items.Count)
+        f.ComboBox1.SelectedIndex = 1
+        Assert.Equal("25", f.TextBox4.Text)
+    End Sub
+
+    <Fact>
+    Sub ReflectingSurfacePutsItsAbsorption()
+        Dim f = Start()
+        f.RadioButton7.Checked = True
+        f.ComboBox3.SelectedIndex = 0
+        Assert.Equal(CStr(0.035), f.TextBox10.Text)
+        f.ComboBox3.SelectedIndex = 22
+        Assert.Equal(CStr(0.72), f.TextBox10.Text)
+    End Sub
+
+    <Fact>
+    Sub CalculationForACeilingLoudspeaker()
+        Dim f = Start()
+        f.ComboBox1.SelectedIndex = 2
+        f.BR.PerformClick()
+        Assert.Equal({
+            "Звуковое давление громкоговорителя Pдб: " & Format(97.78, "0.00") & " дБ",
+            "Эффективная дальность звучания, D = " & Format(44.56, "0.00") & " м",
+            "Звуковое давление в РТ, L = " & Format(82.8, "0.00") & " дБ",
+            "Эффективная площадь, озвуч. одним громк-м, S = " & Format(19.63, "0.00") & " м.кв",
+            "Примерное количество громк-лей относительно площади, К = 6 шт.",
+            "________________________________________________________",
+            "РЕКОМЕНДАЦИИ ПО РАССТАНОВКЕ ГРОМКОГОВОРИТЕЛЕЙ:",
+            "Помещение: Прямоугольной формы с низкими потолками",
+            "Расстановку громкоговорителей в данном помещении",
+            "рекомендуется осуществлять с учетом отражений от пола",
+            "Шаг расстановки громкоговорителей без учета отражений: " & Format(5, "0.00") & " м.",
+            "Количество цепочек громкоговорителей: 2 шт.",
+            "Количество громоговорителей: " & Format(4, "0.00") & " шт."}, Lines(f))
+        Assert.Equal(1, f.ИндКарт)
+    End Sub
+
+    <Fact>
+    Sub ReportHoldsTheInputsResultsAndScheme()
+        Dim f = Start()
+        f.ComboBox1.SelectedIndex = 2
+        f.BR.PerformClick()
+        IO.File.Delete("Результаты расчета")
+        Assert.Equal(1, Answer(Sub() f.Button1.PerformClick()))
+        Dim report = IO.File.ReadAllLines("Результаты расчета")
+        IO.File.Delete("Результаты расчета")
+        Assert.Contains("Тип громкоговорителя: Потолочный", report)
+        Assert.Contains("Уровень шума (УШ) в помещении, УШ = 50 дБ", report)
+        Assert.Contains("Высота установки громкоговорителя, H = 4 м", report)
+        Assert.Contains("Расстояние от громкоговорителя до РТ, r = 5 м", report)
+        For Each line In Lines(f)
+            Assert.Contains(line, report)
+        Next
+        Assert.Contains("Схема расстановки: Рис 2 см. Описание Калькулятора", report)
+    End Sub
 End Class

@@ -15,6 +15,13 @@ Module Program
     End Function
 
     ''' <summary>
+    ''' The lines of the results list.
+    ''' </summary>
+    Function Lines(f As Form1) As String()
+        Return f.ListBox1.Items.Cast(Of String).ToArray()
+    End Function
+
+    ''' <summary>
     ''' Runs a click that may open a message box, closes each box, and returns how many there were.
     ''' </summary>
     Function Answer(click As Action) As Integer
