@@ -882,11 +882,11 @@ Public Class Form1
 
                 ' θ is the full beam width, and dividing by 360 instead of 180 takes half of it. H
                 ' = 4, θ = 90 gives R = 2.5 m and S = 19.63 m².
-                R = (Val(TextBox8.Text) - 1.5) * Math.Tan(Val(TextBox3.Text) * Math.PI / 360)
+                R = (Val(TextBox8.Text.Replace(",", ".")) - 1.5) * Math.Tan(Val(TextBox3.Text) * Math.PI / 360)
 
             End If
             If RadioButton7.Checked = True And Chekit = -1 Then
-                R = (Val(TextBox8.Text) + 1.5) * Math.Tan(Val(TextBox3.Text) * Math.PI / 360)
+                R = (Val(TextBox8.Text.Replace(",", ".")) + 1.5) * Math.Tan(Val(TextBox3.Text) * Math.PI / 360)
             End If
             S = Math.PI * R ^ 2
         End If
@@ -941,7 +941,7 @@ Public Class Form1
             MsgBox("Длина помещения (а) д.б. больше его ширины (b)")
 
             TextBox6.Focus()
-
+            Exit Sub
 
         End If
 
@@ -1020,7 +1020,7 @@ Public Class Form1
         b = Val(TextBox7.Text) ' ширина помещения
 
         TextBox8.Text = TextBox8.Text.Replace(".", ",")
-        H = Val(TextBox8.Text) 'высота помещения или длина АС на стойке
+        H = Val(TextBox8.Text.Replace(",", ".")) 'высота помещения или длина АС на стойке
 
         '*---------------------------------
         Sl_p_parall = Rast_Z2 = Dalnost_sredn_2T = 0
@@ -1041,19 +1041,19 @@ Public Class Form1
         ' distance of 3.54 m and a step of 5 m.
         Daln_T = (H - 1.5) * Math.Tan(Val(TextBox3.Text) * Math.PI / 360)
         Dalnost_sredn_T = (H - 1.5) / Math.Cos(Val(TextBox3.Text) * Math.PI / 360)
-        Sh_parall = 2 * Daln_T
+        Sh_parall = Math.Round(2 * Daln_T, 2)
 
         ' With reflection the vertical run is H + 1.5, the drop to the floor and back up to the
         ' 1.5 m plane. H = 4, θ = 90 gives a radius of 5.5 m and a step of 11 m.
         Daln_L = (H + 1.5) * Math.Tan(Val(TextBox3.Text) * Math.PI / 360)
         Dalnost_sredn_L = (H + 1.5) / Math.Cos(Val(TextBox3.Text) * Math.PI / 360)
 
-        Sh_pol = 2 * Daln_L
+        Sh_pol = Math.Round(2 * Daln_L, 2)
         '-****************************************************************
 
         Z_daln = ZvD - 20 * Math.Log10(Dalnost_sredn_T)
 
-        Alfa = Math.Atan(Math.Sqrt(Daln_T ^ 2 / (H + 1.5)))
+        Alfa = Math.Atan(Math.Sqrt(Daln_T ^ 2) / (H + 1.5))
         Z_rev = ZvD - 20 * Math.Log10((H + 1.5) / (Math.Cos(Alfa))) - Z_pogl
 
         ' Levels are added as energies, not as decibels: two paths of 80 dB each give 83.01 dB, so
@@ -1078,7 +1078,7 @@ Public Class Form1
         ' distance = √200 = 14.14 m, Sh_stena = 19.36 m.
         Dalnost_sredn_2T = Math.Sqrt((H - 1.5) ^ 2 + b ^ 2 + Rast_Z2 ^ 2)
 
-        Sh_stena = 2 * Rast_Z2
+        Sh_stena = Math.Round(2 * Rast_Z2, 2)
 
         'Вдоль одной стены
         Rast_Z1 = Math.Sqrt((b * Math.Tan(Val(TextBox3.Text) * Math.PI / 360)) ^ 2 - ((H - 1.5) / 2) ^ 2)
@@ -1087,7 +1087,7 @@ Public Class Form1
         Dalnost_sredn_1 = Math.Sqrt(((H - 1.5) / 2) ^ 2 + b ^ 2 + Rast_Z1 ^ 2)
 
 
-        Sh_stena_pol = 4 * Rast_Z1
+        Sh_stena_pol = Math.Round(4 * Rast_Z1, 2)
 
         'Обычный реальный
         Z_daln = ZvD - 20 * Math.Log10(Dalnost_sredn_2T)
@@ -1113,7 +1113,7 @@ Public Class Form1
         Rast_Z2L = Rast_Z2
         Dalnost_sredn_2L = Dalnost_sredn_2T
 
-        Sh_shah = 2 * Rast_Z2L
+        Sh_shah = Math.Round(2 * Rast_Z2L, 2)
         'Во встречном порядке
         Rast_Z2V = Math.Sqrt((b / 2 * Math.Tan(Val(TextBox3.Text) * Math.PI / 360)) ^ 2 - (H - 1.5) ^ 2)
 
@@ -1121,7 +1121,7 @@ Public Class Form1
         ' distance of √50 = 7.07 m and Sh_vstr = 8.66 m.
         Dalnost_sredn_V = Math.Sqrt((H - 1.5) ^ 2 + (b / 2) ^ 2 + Rast_Z2V ^ 2)
 
-        Sh_vstr = 2 * Rast_Z2V
+        Sh_vstr = Math.Round(2 * Rast_Z2V, 2)
         '*************************************************************
         If TipG = 1 Then    'Потолочный
 
@@ -1197,35 +1197,35 @@ Public Class Form1
 
                 ' The total is chains across b times speakers per chain along a, each rounded up
                 ' on a remainder. a = b = 10 with step 5 gives 2 chains and 4 speakers.
-                If b Mod Format(Sh_parall, "0") = 0 Then
+                If b Mod Sh_parall = 0 Then
                     K_parall = Int(b / Sh_parall)
                 End If
-                If b Mod Format(Sh_parall, "0") > 0 Then
+                If b Mod Sh_parall > 0 Then
                     K_parall = Int(b / Sh_parall) + 1
                 End If
 
 
-                If a Mod Format(Sh_parall, "0") = 0 Then
+                If a Mod Sh_parall = 0 Then
                     K_no_pol = K_parall * Int(a / Sh_parall)
                 End If
 
-                If a Mod Format(Sh_parall, "0") > 0 Then
+                If a Mod Sh_parall > 0 Then
                     K_no_pol = K_parall * (Int(a / Sh_parall) + 1)
                 End If
             Else
-                If b Mod Format(Sh_pol, "0") = 0 Then
+                If b Mod Sh_pol = 0 Then
                     K_parall = Int(b / Sh_pol)
                 End If
-                If b Mod Format(Sh_pol, "0") > 0 Then
+                If b Mod Sh_pol > 0 Then
 
                     K_parall = Int(b / Sh_pol) + 1
 
                 End If
 
-                If a Mod Format(Sh_pol, "0") = 0 Then
+                If a Mod Sh_pol = 0 Then
                     K_no_pol = K_parall * Int(a / Sh_pol)
                 End If
-                If a Mod Format(Sh_pol, "0") > 0 Then
+                If a Mod Sh_pol > 0 Then
 
                     K_no_pol = K_parall * (Int(a / Sh_pol) + 1)
                 End If
@@ -1368,12 +1368,12 @@ Public Class Form1
                 ' list before the next one replaces it.
                 If Flag_stena(0) = True Then
 
-                    If a Mod Format(Sh_stena, "0") = 0 Then
+                    If a Mod Sh_stena = 0 Then
                         K_no_pol = Int(a / Sh_stena)
 
                     End If
 
-                    If a Mod Format(Sh_stena, "0") > 0 Then
+                    If a Mod Sh_stena > 0 Then
                         K_no_pol = Int(a / Sh_stena) + 1
 
                     End If
@@ -1386,11 +1386,11 @@ Public Class Form1
 
                     ' Staggered: an exact fit gives two per step, and a remainder adds one. a = 30
                     ' with step 10 gives 6, and a = 25 gives 5.
-                    If a Mod Format(Sh_shah, "0") = 0 Then
+                    If a Mod Sh_shah = 0 Then
                         K_no_pol = 2 * Int(a / Sh_shah)
                     End If
 
-                    If a Mod Format(Sh_shah, "0") > 0 Then
+                    If a Mod Sh_shah > 0 Then
 
                         K_no_pol = 2 * Int(a / Sh_shah) + 1
                     End If
@@ -1400,11 +1400,11 @@ Public Class Form1
                 End If
                 If Flag_stena(2) = True Then
 
-                    If a Mod Format(Sh_vstr, "0") = 0 Then
+                    If a Mod Sh_vstr = 0 Then
                         K_no_pol = 2 * Int(a / Sh_vstr)
                     End If
 
-                    If a Mod Format(Sh_vstr, "0") > 0 Then
+                    If a Mod Sh_vstr > 0 Then
 
                         ' Opposite walls add a full pair on a remainder: a = 25 with step 10 gives
                         ' 6.
@@ -1417,12 +1417,12 @@ Public Class Form1
             Else
                 If Flag_stena(3) = True Then
 
-                    If a Mod Format(Sh_stena_pol, "0") = 0 Then
+                    If a Mod Sh_stena_pol = 0 Then
                         K_no_pol = Int(a / Sh_stena_pol)
 
                     End If
 
-                    If a Mod Format(Sh_stena_pol, "0") > 0 Then
+                    If a Mod Sh_stena_pol > 0 Then
                         K_no_pol = Int(a / Sh_stena_pol) + 1
 
                     End If
@@ -1433,11 +1433,11 @@ Public Class Form1
                 End If
                 If Flag_stena(4) = True Then
 
-                    If a Mod Format(Sh_shah, "0") = 0 Then
+                    If a Mod Sh_shah = 0 Then
                         K_no_pol = 2 * Int(a / Sh_shah)
                     End If
 
-                    If a Mod Format(Sh_shah, "0") > 0 Then
+                    If a Mod Sh_shah > 0 Then
 
                         K_no_pol = 2 * Int(a / Sh_shah) + 1
                     End If
@@ -1447,11 +1447,11 @@ Public Class Form1
                 End If
                 If Flag_stena(5) = True Then
 
-                    If a Mod Format(Sh_vstr, "0") = 0 Then
+                    If a Mod Sh_vstr = 0 Then
                         K_no_pol = 2 * Int(a / Sh_vstr)
                     End If
 
-                    If a Mod Format(Sh_vstr, "0") > 0 Then
+                    If a Mod Sh_vstr > 0 Then
 
                         K_no_pol = 2 * (Int(a / Sh_vstr) + 1)
                     End If

@@ -96,6 +96,26 @@ Public Class JobTests
             "Количество цепочек громкоговорителей: 2 шт.",
             "Количество громоговорителей: " & Format(4, "0.00") & " шт."}, Lines(f))
         Assert.Equal(1, f.ИндКарт)
+
+        f.TextBox8.Text = "4.5"
+        f.BR.PerformClick()
+        Assert.Contains("Эффективная площадь, озвуч. одним громк-м, S = " & Format(28.27, "0.00") & " м.кв", Lines(f))
+        Assert.Contains("Шаг расстановки громкоговорителей без учета отражений: " & Format(6, "0.00") & " м.", Lines(f))
+
+        f.TextBox8.Text = "4"
+        f.TextBox3.Text = "85"
+        f.BR.PerformClick()
+        Assert.Contains("Шаг расстановки громкоговорителей без учета отражений: " & Format(4.58, "0.00") & " м.", Lines(f))
+        Assert.Contains("Количество цепочек громкоговорителей: 3 шт.", Lines(f))
+        Assert.Contains("Количество громоговорителей: " & Format(9, "0.00") & " шт.", Lines(f))
+
+        f.TextBox3.Text = "90"
+        f.TextBox4.Text = "67"
+        f.RadioButton7.Checked = True
+        f.ComboBox3.SelectedIndex = 0
+        f.BR.PerformClick()
+        Assert.Contains("Шаг расстановки громоговорителей с учетом отражений: " & Format(11, "0.00") & " м.", Lines(f))
+        Assert.DoesNotContain("Мощности выбранного громкоговорителя не достаточно.", Lines(f))
     End Sub
 
     <Fact>

@@ -64,6 +64,10 @@ Public Class RuleTests
             "Пересчитанная Эффективная дальность звучания гр-ля",
             "с учетом отражений от пола составит, D = " & Format(60.43, "0.00") & " м"},
             Program.Lines(f).Skip(11))
+
+        f.TextBox6.Text = "18"
+        f.BR.PerformClick()
+        Assert.Contains("Колво громк-лей для расстановки во встречном направлении: " & Format(6, "0.00") & " шт.", Program.Lines(f))
     End Sub
 
     <Fact>
